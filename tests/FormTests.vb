@@ -1,3 +1,5 @@
+Imports Microsoft.Win32
+
 ''' <summary>One test for each job of the window, through the form as the program builds it.</summary>
 Public Class FormTests
     Implements IDisposable
@@ -13,6 +15,7 @@ Public Class FormTests
 
     Sub Dispose() Implements IDisposable.Dispose
         form.Dispose()
+        EndClients()
         Uninstall()
     End Sub
 
@@ -97,6 +100,69 @@ Public Class FormTests
         Assert.True(WaitFor(Function() form.多开按钮.Enabled))
         Assert.False(form.未安装提示1.Visible)
         Assert.False(form.下载图标.Visible)
+        Process.Start(IO.Path.Combine(Clients, "WeChat.exe"), "/new")
+        Process.Start(IO.Path.Combine(Clients, "WeChat.exe"), "/new")
+        Assert.True(WaitFor(Function() form.结束进程按钮.Text = "结束 2 个微信进程", 10000))
+        Assert.True(form.结束进程按钮.Visible)
+        Assert.False(form.多开按钮.Visible)
+    End Sub
+
+    <Fact>
+    Sub Launch_StartsTheCountOfCopies_OrTellsOfAFailedStart()
+        Install("WeChat", "InstallPath", Clients)
+        Open()
+        form.打开个数滑块.Value = 3
+        Raise(form.多开按钮, "OnClick", EventArgs.Empty)
+        Assert.True(WaitFor(Function() Running("WeChat") = 3, 10000))
+        Assert.Equal("已成功打开3个微信", form.提示文字.Text)
+
+        form.安装位置文本框1.Text = folder & "\missing\WeChat.exe"
+        Raise(form.多开按钮, "OnClick", EventArgs.Empty)
+        Assert.Equal("多开出现问题", form.提示文字.Text)
+    End Sub
+
+    <Fact>
+    Sub Launch_OnTheEnterpriseTab_WritesMultiInstancesOnlyWhenMissing()
+        Install("WXWork", "Executable", IO.Path.Combine(Clients, "WXWork.exe"))
+        Open()
+        form.选项卡.SelectedIndex = 1
+        form.打开个数滑块.Value = 2
+        Raise(form.多开按钮, "OnClick", EventArgs.Empty)
+        Assert.True(WaitFor(Function() Running("WXWork") = 2, 10000))
+        Assert.Equal("已成功打开2个企业微信", form.提示文字.Text)
+        Using key = Registry.CurrentUser.OpenSubKey("Software\Tencent\WXWork", True)
+            Assert.Equal(5, key.GetValue("multi_instances"))
+            Assert.Equal(RegistryValueKind.DWord, key.GetValueKind("multi_instances"))
+            key.SetValue("multi_instances", 7, RegistryValueKind.DWord)
+        End Using
+
+        EndClients()
+        Raise(form.多开按钮, "OnClick", EventArgs.Empty)
+        Assert.True(WaitFor(Function() Running("WXWork") = 2, 10000))
+        Assert.Equal(7, Registry.CurrentUser.OpenSubKey("Software\Tencent\WXWork").GetValue("multi_instances"))
+    End Sub
+
+    <Fact>
+    Sub End_AfterYesEndsEveryCopy()
+        Install("WeChat", "InstallPath", Clients)
+        Process.Start(IO.Path.Combine(Clients, "WeChat.exe"), "/new")
+        Process.Start(IO.Path.Combine(Clients, "WeChat.exe"), "/new")
+        Assert.True(WaitFor(Function() Running("WeChat") = 2, 10000))
+        Open()
+        Dim title = OnDialog(Sub(dialog) dialog.DialogResult = DialogResult.Yes)
+        Raise(form.结束进程按钮, "OnClick", EventArgs.Empty)
+        Assert.Equal("提示", title())
+        Assert.True(WaitFor(Function() Running("WeChat") = 0))
+        Assert.Equal("已结束2个微信进程", form.提示文字.Text)
+    End Sub
+
+    <Fact>
+    Sub SilentMode_StartsTheCopiesAndExitsWithoutAWindow()
+        Install("WXWork", "Executable", IO.Path.Combine(Clients, "WXWork.exe"))
+        Using program = Process.Start("mono", """" & IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "part.exe") & """ /slient /wxwork /d2")
+            Assert.True(program.WaitForExit(20000))
+        End Using
+        Assert.True(WaitFor(Function() Running("WXWork") = 2, 10000))
     End Sub
 
     <Fact>

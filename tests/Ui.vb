@@ -50,6 +50,20 @@ Module Ui
         End Using
     End Sub
 
+    ''' <summary>The folder of the stand-in clients' launchers, WeChat.exe and WXWork.exe.</summary>
+    ReadOnly Property Clients As String = IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../stubs/clients"))
+
+    Function Running(name As String) As Integer
+        Return Process.GetProcessesByName(name).Length
+    End Function
+
+    Sub EndClients()
+        For Each copy In Process.GetProcessesByName("WeChat").Concat(Process.GetProcessesByName("WXWork"))
+            copy.Kill()
+            copy.WaitForExit()
+        Next
+    End Sub
+
     Sub Uninstall()
         Registry.CurrentUser.DeleteSubKeyTree("Software\Tencent", False)
         Registry.CurrentUser.Flush()
