@@ -174,6 +174,22 @@ Public Class FormTests
     End Sub
 
     <Fact>
+    Sub Shortcut_SavesTheSwitchesForTheTabTheCountAndTheExit()
+        Install("WXWork", "Executable", IO.Path.Combine(Clients, "WXWork.exe"))
+        Open()
+        form.选项卡.SelectedIndex = 1
+        form.打开个数滑块.Value = 2
+        form.多开后退出.Checked = True
+        Raise(form.创建快捷方式图标, "OnClick", EventArgs.Empty)
+        Dim shortcut = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory), "微信多开.lnk")
+        Dim lines = IO.File.ReadAllLines(shortcut)
+        IO.File.Delete(shortcut)
+        Assert.Contains("Arguments= /wxwork /d2 /autoend", lines)
+        Assert.Contains("TargetPath=" & Application.ExecutablePath, lines)
+        Assert.Equal("已创建快捷方式", form.提示文字.Text)
+    End Sub
+
+    <Fact>
     Sub Tip_HidesItselfAfterFiveSeconds()
         Install("WXWork", "Executable", "/opt/WXWork.exe")
         Open()
