@@ -1,5 +1,3 @@
-Imports Microsoft.Win32
-
 ''' <summary>One test for each job of the window, through the form as the program builds it.</summary>
 Public Class FormTests
     Implements IDisposable

@@ -1,6 +1,3 @@
-Imports System.Reflection
-Imports Microsoft.Win32
-
 ' The tests share the form's registry keys, the clients' processes and one display.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 

@@ -1,5 +1,3 @@
-Imports System.Runtime.InteropServices
-
 ''' <summary>
 ''' Stand-in for the Windows Script Host shell object, which needs COM and Windows. It has only what the form
 ''' calls: the desktop folder, and shortcuts that are saved as plain text, one "name=value" line a property.
