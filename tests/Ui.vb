@@ -54,6 +54,13 @@ Module Ui
         Return Process.GetProcessesByName(name).Length
     End Function
 
+    ''' <summary>Starts copies of a stand-in client through its launcher, as the program does.</summary>
+    Sub StartClients(launcher As String, count As Integer)
+        For i = 1 To count
+            Process.Start(IO.Path.Combine(Clients, launcher), "/new")
+        Next
+    End Sub
+
     Sub EndClients()
         For Each copy In Process.GetProcessesByName("WeChat").Concat(Process.GetProcessesByName("WXWork"))
             copy.Kill()
