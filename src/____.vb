@@ -200,7 +200,7 @@ Public Class 微信多开
         Else
             ' The WXWork key is only read here. The write below goes through the full key path, so
             ' it does not depend on this handle being writable.
-            Dim workPathKey As Microsoft.Win32.RegistryKey = My.Computer.Registry.CurrentUser.OpenSubKey("Software", True).OpenSubKey("Tencent\WXWork")
+            Dim workPathKey As Microsoft.Win32.RegistryKey = My.Computer.Registry.CurrentUser.OpenSubKey("Software\Tencent\WXWork")
             If workPathKey IsNot Nothing Then
                 ' multi_instances is written as DWORD 5 only when the value does not exist yet; an
                 ' existing value is left as it is. Both branches then run the same launch loop.
@@ -247,6 +247,7 @@ Public Class 微信多开
                         End
                     End If
                 End If
+                workPathKey.Close()
             End If
         End If
     End Sub
