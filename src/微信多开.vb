@@ -6,7 +6,7 @@ Public Class 微信多开
     ''' <summary>
     ''' FileOk fires only when a file is accepted; cancelling leaves the current path unchanged.
     ''' </summary>
-    Private Sub OpenFileDialog1_FileOk(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles 安装位置对话框1.FileOk
+    Private Sub 安装位置对话框1_FileOk(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles 安装位置对话框1.FileOk
         安装位置文本框1.Text = 安装位置对话框1.FileName
     End Sub
 
@@ -291,7 +291,7 @@ Public Class 微信多开
     ''' This runs every 500 ms. The launch button and the end button share one spot, so exactly one
     ''' of them is shown. Launching is hidden whenever any copy of the selected client is running.
     ''' </summary>
-    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles 定时器1.Tick
+    Private Sub 定时器1_Tick(sender As Object, e As EventArgs) Handles 定时器1.Tick
         多开按钮.Text = "多开" & 选项卡.SelectedTab.Text
         ' Both counts are read on every tick, whichever tab is selected.
         Dim 微信个数 As Integer = System.Diagnostics.Process.GetProcessesByName("WeChat").Length
@@ -524,7 +524,7 @@ Public Class 微信多开
 
     End Function
 
-    Private Sub PictureBox1_Click(sender As Object, e As EventArgs) Handles 下载图标.Click
+    Private Sub 下载图标_Click(sender As Object, e As EventArgs) Handles 下载图标.Click
         If 选项卡.SelectedIndex = 0 Then
             Try
                 System.Diagnostics.Process.Start("https://weixin.qq.com", "")
