@@ -175,26 +175,26 @@ Public Class 微信多开
     Private Sub 多开按钮_Click(sender As Object, e As EventArgs) Handles 多开按钮.Click
         If 选项卡.SelectedIndex = 0 Then
             Dim 执行的程序 As String = 安装位置文本框1.Text
-            Dim HasError As Boolean = False
+            Dim 打开成功 As Boolean = False
             ' The count is read from the label text, which the slider handler and the /dN switches
             ' keep in step with the slider.
             For i As Integer = 1 To Int(打开个数.Text)
                 Try
                     System.Diagnostics.Process.Start(执行的程序, "/new")
-                    ' HasError is True after a successful start. Only the last loop pass decides
-                    ' its final value, so the program exits only when the last start succeeded.
-                    HasError = True
+                    ' Only the last loop pass decides the final value of 打开成功, so the program
+                    ' exits only when the last start succeeded.
+                    打开成功 = True
                     提示文字.Text = "已成功打开" & 打开个数.Text & "个微信"
                     提示文字.Visible = True
                     定时器2.Start()
                 Catch ex As Exception
-                    HasError = False
+                    打开成功 = False
                     提示文字.Text = "多开出现问题"
                     提示文字.Visible = True
                     定时器2.Start()
                 End Try
             Next
-            If 多开后退出.Checked = True And HasError = True Then
+            If 多开后退出.Checked = True And 打开成功 = True Then
                 End
             End If
         Else
@@ -207,43 +207,43 @@ Public Class 微信多开
                 If workPathKey.GetValue("multi_instances") Is Nothing Then
                     My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Tencent\WXWork", "multi_instances", 5, RegistryValueKind.DWord)
                     Dim 执行的程序 As String = 安装位置文本框2.Text
-                    Dim HasError As Boolean = False
+                    Dim 打开成功 As Boolean = False
                     For i As Integer = 1 To Int(打开个数.Text)
                         Try
                             System.Diagnostics.Process.Start(执行的程序, "/new")
-                            HasError = True
+                            打开成功 = True
                             提示文字.Text = "已成功打开" & 打开个数.Text & "个企业微信"
                             提示文字.Visible = True
                             定时器2.Start()
                         Catch ex As Exception
-                            HasError = False
+                            打开成功 = False
                             提示文字.Text = "多开出现问题"
                             提示文字.Visible = True
                             定时器2.Start()
                         End Try
                     Next
-                    If 多开后退出.Checked = True And HasError = True Then
+                    If 多开后退出.Checked = True And 打开成功 = True Then
                         End
                     End If
                 Else
 
                     Dim 执行的程序 As String = 安装位置文本框2.Text
-                    Dim HasError As Boolean = False
+                    Dim 打开成功 As Boolean = False
                     For i As Integer = 1 To Int(打开个数.Text)
                         Try
                             System.Diagnostics.Process.Start(执行的程序, "/new")
-                            HasError = True
+                            打开成功 = True
                             提示文字.Text = "已成功打开" & 打开个数.Text & "个企业微信"
                             提示文字.Visible = True
                             定时器2.Start()
                         Catch ex As Exception
-                            HasError = False
+                            打开成功 = False
                             提示文字.Text = "多开出现问题"
                             提示文字.Visible = True
                             定时器2.Start()
                         End Try
                     Next
-                    If 多开后退出.Checked = True And HasError = True Then
+                    If 多开后退出.Checked = True And 打开成功 = True Then
                         End
                     End If
                 End If
